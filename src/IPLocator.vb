@@ -66,6 +66,7 @@ Partial Public Class IPLocator
         Try
             'With left index, I found out starting point of text starting to indexing
             Dim startIndex As Integer = data.IndexOf(left)
+            If startIndex < 0 Then Throw New ArgumentException("left marker not found")
 
             'With end index, I fond the end of text indexing
             Dim endIndex As Integer = data.IndexOf(right)
