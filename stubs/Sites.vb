@@ -34,8 +34,8 @@ Public Class Sites
     End Property
 
     ' Rows split on "|"; blank lines and lines starting with "#" are left out.
-    Private Shared Function ReadTable(ByVal file As String) As String()()
-        Return IO.File.ReadAllLines(file).Where(Function(line) line.Trim() <> "" AndAlso Not line.StartsWith("#")) _
+    Private Shared Function ReadTable(ByVal table As String) As String()()
+        Return File.ReadAllLines(table).Where(Function(line) line.Trim() <> "" AndAlso Not line.StartsWith("#")) _
             .Select(Function(line) line.Split("|"c)).ToArray()
     End Function
 
