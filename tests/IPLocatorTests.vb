@@ -34,8 +34,7 @@ Public Class SitesFixture
 
     Public Sub New()
         Dim addresses As String = Path.GetTempFileName(), stations As String = Path.GetTempFileName()
-        File.WriteAllText(addresses, "10.0.0.0/8|France|FR|Europe|EU|Brittany|Rennes|48.11|1.68|Other|other" & vbLf &
-                          "127.0.0.0/8|Norway|NO|Europe|EU|Oslo|Oslo|59.91|10.75|Telenor|Telenor Broadband")
+        File.WriteAllText(addresses, "127.0.0.0/8|Norway|NO|Europe|EU|Eastern Norway|Oslo|59.91|10.75|Telenor|Telenor Broadband")
         File.WriteAllText(stations, "01492|Oslo Blindern|59.94|10.72|94|9:15 AM|3:12 PM|Clear|23|5|clear|Light Snow|14|nt_snow")
         Dim server As New SiteStandIn.Sites(addresses, stations, 0)
         Dim serving As New Threading.Thread(AddressOf server.Serve) With {.IsBackground = True}
@@ -68,7 +67,7 @@ Public Class SitesTests
         Assert.Equal("127.0.0.1", sites.Shown("tbPublicIP").Text)
         Assert.Equal("Europe (EU)", sites.Shown("tbContinent").Text)
         Assert.Equal("Oslo", sites.Shown("tbCity").Text)
-        Assert.Equal("Oslo", sites.Shown("tbRegion").Text)
+        Assert.Equal("Eastern Norway", sites.Shown("tbRegion").Text)
         Assert.Equal("Telenor", sites.Shown("tbISP").Text)
         Assert.Equal("Telenor Broadband", sites.Shown("tbBroadband").Text)
         Assert.Equal("47", sites.Shown("tbTelPrefix").Text)
