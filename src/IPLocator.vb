@@ -175,19 +175,27 @@ Partial Public Class IPLocator
     'for continent, with >, it normalize this information by formating remove html>> strong > .. format
     Public Function continent() As String
         Dim C As String = extractSubject(ipLookup, "Country Continent", "Country Latitude")
-        ' Keeps the pieces after the second and fourth ">".
-        C = C.Split(">"c)(2) & C.Split(">"c)(4)
-        C = C.Replace("</font", "")
-        ' Puts a space before the last four characters. For example, "ABCDEF(XY)" has length 10,
-        ' so the space goes in at index 6, giving "ABCDEF (XY)".
-        C = C.Insert(C.Length - 4, " ")
+        Try
+            ' Keeps the pieces after the second and fourth ">".
+            C = C.Split(">"c)(2) & C.Split(">"c)(4)
+            C = C.Replace("</font", "")
+            ' Puts a space before the last four characters. For example, "ABCDEF(XY)" has length 10,
+            ' so the space goes in at index 6, giving "ABCDEF (XY)".
+            C = C.Insert(C.Length - 4, " ")
+        Catch
+            C = "Not Resolved!"
+        End Try
         Return C
     End Function
 
     'for net Broadband
     Public Function netBroadband() As String
         Dim NB As String = extractSubject(ipLookup, "show IP which belongs to", "Time zone")
-        Return NB.Split(">"c)(1).Split("<"c)(0)
+        Try
+            Return NB.Split(">"c)(1).Split("<"c)(0)
+        Catch
+            Return "Not Resolved!"
+        End Try
     End Function
 
     ' for phone prefix, through ISO code it ll give number code
@@ -248,9 +256,8 @@ Partial Public Class IPLocator
     End Function
     ' country name with the country code taken from the flag icon path
     Public Function country() As String
-        ' The country code is derived the same way as in countryCode(), but it is not guarded
-        ' here.
-        Return extractSubject(ipLookup, ":&nbsp;&nbsp;<font color='#980000'> ", "</font>&nbsp;&nbsp;<img src='") & ("(" & flagLocation.Split("/"c)(2).Remove(2).ToUpper() & ")")
+        ' The country code comes from countryCode(), so a flag path without one gives "()".
+        Return extractSubject(ipLookup, ":&nbsp;&nbsp;<font color='#980000'> ", "</font>&nbsp;&nbsp;<img src='") & ("(" & countryCode() & ")")
     End Function
     ' isp corporation is returned
     Public Function isp() As String
@@ -291,13 +298,21 @@ Partial Public Class IPLocator
         Dim temp As String = extractSubject(weatherLookup, "<div id=""sRise""><span class=""b"">", "<div id=""sSet""><span class=""b"">")
         ' Joins the text before and after the first "<" and drops the closing span tag. For
         ' example, "X</span>Y<..." gives "XY".
-        Return (temp.Split("<"c)(0) & temp.Split("<"c)(1)).Replace("/span>", "")
+        Try
+            Return (temp.Split("<"c)(0) & temp.Split("<"c)(1)).Replace("/span>", "")
+        Catch
+            Return "Not Resolved!"
+        End Try
     End Function
 
     ' sun set time
     Public Function sunSet() As String
         Dim temp As String = extractSubject(weatherLookup, "<div id=""sSet""><span class=""b"">", "<div id=""nowMoon""")
-        Return (temp.Split("<"c)(0) & temp.Split("<"c)(1)).Replace("/span>", "")
+        Try
+            Return (temp.Split("<"c)(0) & temp.Split("<"c)(1)).Replace("/span>", "")
+        Catch
+            Return "Not Resolved!"
+        End Try
     End Function
 
     'returncs windspeed in mptp
@@ -309,13 +324,21 @@ Partial Public Class IPLocator
     Public Function nowSky() As String
         ' The og:title is split on "|". Field 2 runs up to the closing quote, and Remove(0, 1)
         ' drops the leading space.
-        Return extractSubject(weatherLookup, "og:title", "Refresh").ToString().Split("|"c)(2).Split(""""c)(0).Remove(0, 1)
+        Try
+            Return extractSubject(weatherLookup, "og:title", "Refresh").ToString().Split("|"c)(2).Split(""""c)(0).Remove(0, 1)
+        Catch
+            Return "Not Resolved!"
+        End Try
     End Function
 
     ' Temperature now
     Public Function nowTemperature() As String
         ' For example, field 1 " 20&deg;F" is cut at "&" to " 20", then trimmed to "20".
-        Return extractSubject(weatherLookup, "og:title", "Refresh").ToString().Split("|"c)(1).Split("&"c)(0).Remove(0, 1)
+        Try
+            Return extractSubject(weatherLookup, "og:title", "Refresh").ToString().Split("|"c)(1).Split("&"c)(0).Remove(0, 1)
+        Catch
+            Return "Not Resolved!"
+        End Try
     End Function
 
     ' the 'code' under sky condition code sets 'pink/red/blue..' .png picture name,

@@ -19,6 +19,39 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub WindowOpensWithNotResolvedWhenThePagesLackTheMarkers()
+        Dim plain As New TcpListener(IPAddress.Loopback, 0)
+        plain.Start()
+        Dim answering As New Threading.Thread(
+            Sub()
+                Do
+                    Using client As TcpClient = plain.AcceptTcpClient(), stream As NetworkStream = client.GetStream()
+                        Dim reader As New StreamReader(stream)
+                        Do While reader.ReadLine() <> ""
+                        Loop
+                        Dim answer As Byte() = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & vbCrLf & "<html><body>Moved</body></html>")
+                        stream.Write(answer, 0, answer.Length)
+                    End Using
+                Loop
+            End Sub) With {.IsBackground = True}
+        answering.Start()
+        WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & CType(plain.LocalEndpoint, IPEndPoint).Port)
+        Using window As New IPLocator()
+            window.Show()
+            Assert.True(window.Visible)
+            Dim shown = Function(name As String) window.Controls.Find(name, True)(0).Text
+            Assert.Equal("Not Resolved!()", shown("lbCountry"))
+            Assert.Equal("Not Resolved!", shown("tbContinent"))
+            Assert.Equal("Not Resolved!", shown("tbBroadband"))
+            Assert.Equal("Sunrise: Not Resolved!", shown("lbSunrise"))
+            Assert.Equal("Sunset:  Not Resolved!", shown("lbSunset"))
+            Assert.Equal("Sky: Not Resolved!", shown("lbNowSky"))
+            Assert.Equal("Not Resolved!° Degree", shown("lbNowDegree"))
+            Assert.Equal("Sky: Not Resolved!", shown("lbTonightSky"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ExtractSubjectGivesNotResolvedWhenAMarkerIsMissing()
         Using window As New IPLocator()
             Assert.Equal("Not Resolved!", window.extractSubject("a[x b", "[", "]"))
