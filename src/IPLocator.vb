@@ -363,8 +363,8 @@ Partial Public Class IPLocator
 
         Dim maxdegrees As String = extractSubject(weatherLookup, "<div class=""titleSubtle"">Tonight</div>", "<div class=""titleSubtle"">Tomorrow</div>")
         maxdegrees = extractSubject(maxdegrees, "/></a>", "&deg;")
-        ' Every non-digit is removed, including a minus sign or decimal point.
-        Return Regex.Replace(maxdegrees, "[^0-9]", "")
+        ' Every character but a digit or a minus sign is removed, including a decimal point.
+        Return Regex.Replace(maxdegrees, "[^0-9-]", "")
     End Function
 
     ' code under sky condition scheme sets 'pink/red/blue..' .png picture name,
