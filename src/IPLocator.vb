@@ -84,8 +84,8 @@ Partial Public Class IPLocator
     Public Function downloadPicture(ByVal webPath As String) As Image
         Dim resolvedPic As Image = Nothing
         Try
-            Dim bResponse As New WebClient()
-            resolvedPic = System.Drawing.Image.FromStream(New MemoryStream(bResponse.DownloadData(webPath)))
+            Dim client As New WebClient()
+            resolvedPic = System.Drawing.Image.FromStream(New MemoryStream(client.DownloadData(webPath)))
         Catch
         End Try
         Return resolvedPic
