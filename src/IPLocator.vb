@@ -231,7 +231,7 @@ Partial Public Class IPLocator
             Dim strHostInfo As System.Net.IPHostEntry = System.Net.Dns.GetHostByName(strHostName)
             ' Only the first address of the host entry is used. Nothing is returned if the lookup
             ' fails.
-            rIP = CType(strHostInfo.AddressList.GetValue(0), IPAddress).ToString()
+            rIP = strHostInfo.AddressList(0).ToString()
         Catch
         End Try
         Return rIP
