@@ -289,8 +289,7 @@ Partial Public Class IPLocator
         ' Narrowing to the station block first keeps the inner markers from matching elsewhere on
         ' the page.
         Dim temp As String = extractSubject(weatherLookup, "Weather Station</div>", "Report Station")
-        Dim station As String = extractSubject(temp, """nobr""><span class=""b"">", "</span>&nbsp;m</")
-        Return station
+        Return extractSubject(temp, """nobr""><span class=""b"">", "</span>&nbsp;m</")
     End Function
 
     ' sun rise time
