@@ -344,16 +344,16 @@ Partial Public Class IPLocator
     'this codes easily turned into url just give link with name
     'sky condition icon location on website
     Public Function nowSkyViewPicLocation() As String
-        Dim IMGLock As String = extractSubject(weatherLookup, "curIcon", "<div id=""curCond"">")
-        Return extractSubject(IMGLock, "<img src=""", """ width")
+        Dim imageBlock As String = extractSubject(weatherLookup, "curIcon", "<div id=""curCond"">")
+        Return extractSubject(imageBlock, "<img src=""", """ width")
     End Function
 
     'like now sky condition, tonight sky condition is founded as code the same type
     Public Function tonightSky() As String
         ' Cutting the Tonight-to-Tomorrow block first makes the inner markers match the tonight
         ' forecast only. The same applies in the next two functions.
-        Dim TScode As String = extractSubject(weatherLookup, "<div class=""titleSubtle"">Tonight</div>", "<div class=""titleSubtle"">Tomorrow</div>")
-        Return extractSubject(TScode, """foreCondition"">", """foreGlance""").ToString().Split("<"c)(0)
+        Dim tonightBlock As String = extractSubject(weatherLookup, "<div class=""titleSubtle"">Tonight</div>", "<div class=""titleSubtle"">Tomorrow</div>")
+        Return extractSubject(tonightBlock, """foreCondition"">", """foreGlance""").ToString().Split("<"c)(0)
     End Function
 
     ' tonight temperature is founded through regular exprestion and removes other characaters ,the rest will be numeric degree symbol
@@ -370,8 +370,8 @@ Partial Public Class IPLocator
     'this codes easily turned into url just give link with name this function do that
     'sky condition icon location on website
     Public Function tonightSkyViewPicLocation() As String
-        Dim IMGLock As String = extractSubject(weatherLookup, "<div class=""titleSubtle"">Tonight</div>", "<div class=""titleSubtle"">Tomorrow</div>")
-        Return extractSubject(IMGLock, "img src=""", """ alt=")
+        Dim imageBlock As String = extractSubject(weatherLookup, "<div class=""titleSubtle"">Tonight</div>", "<div class=""titleSubtle"">Tomorrow</div>")
+        Return extractSubject(imageBlock, "img src=""", """ alt=")
     End Function
 #End Region
 
